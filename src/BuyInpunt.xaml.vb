@@ -1,0 +1,15 @@
+Imports System.Windows
+
+Public Class BuyInpunt
+    Private Sub Closebtn_Click(sender As Object, e As RoutedEventArgs) Handles Closebtn.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Upd_Click(sender As Object, e As RoutedEventArgs) Handles Upd.Click
+        Dim result = MessageBox.Show("登録しますか？", "更新確認", MessageBoxButton.OKCancel)
+
+        If result = MessageBoxResult.OK Then
+            result = MessageBox.Show("登録しました！", "更新確認", MessageBoxButton.OK)
+        End If
+    End Sub
+End Class

@@ -1,0 +1,7 @@
+Imports System.Windows
+
+Public Class MainWindow
+    Private Sub login_Click(sender As Object, e As RoutedEventArgs) Handles login.Click
+
+    End Sub
+End Class

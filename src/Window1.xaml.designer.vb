@@ -1,0 +1,79 @@
+Option Strict On
+Option Explicit On
+
+
+<Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>  _
+Partial Public Class Window1
+    Inherits System.Windows.Window
+    Implements System.Windows.Markup.IComponentConnector
+    
+    '''<summary>
+    '''logo コントロール。
+    '''</summary>
+    <System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Performance", "CA1823:AvoidUnusedPrivateFields")>  _
+    Friend WithEvents logo As System.Windows.Controls.Image
+    
+    '''<summary>
+    '''UserId コントロール。
+    '''</summary>
+    <System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Performance", "CA1823:AvoidUnusedPrivateFields")>  _
+    Friend WithEvents UserId As System.Windows.Controls.TextBox
+    
+    '''<summary>
+    '''Password コントロール。
+    '''</summary>
+    <System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Performance", "CA1823:AvoidUnusedPrivateFields")>  _
+    Friend WithEvents Password As System.Windows.Controls.PasswordBox
+    
+    '''<summary>
+    '''login コントロール。
+    '''</summary>
+    <System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Performance", "CA1823:AvoidUnusedPrivateFields")>  _
+    Friend WithEvents login As System.Windows.Controls.Button
+    
+    Private _contentLoaded As Boolean
+    
+    '''<summary>
+    '''InitializeComponent
+    '''</summary>
+    <System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("PresentationBuildTasks", "4.0.0.0")>  _
+    Public Sub InitializeComponent() Implements System.Windows.Markup.IComponentConnector.InitializeComponent
+        If _contentLoaded Then
+            Return
+        End If
+        _contentLoaded = true
+        Dim resourceLocater As System.Uri = New System.Uri("/PADjpApp;component/login.xaml", System.UriKind.Relative)
+        
+        #ExternalSource("..\..\Login.xaml",1)
+        System.Windows.Application.LoadComponent(Me, resourceLocater)
+        
+        #End ExternalSource
+    End Sub
+    
+    <System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("PresentationBuildTasks", "4.0.0.0"),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Never),  _
+     System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Design", "CA1033:InterfaceMethodsShouldBeCallableByChildTypes"),  _
+     System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Maintainability", "CA1502:AvoidExcessiveComplexity"),  _
+     System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Performance", "CA1800:DoNotCastUnnecessarily")>  _
+    Public Sub Connect(ByVal connectionId As Integer, ByVal target As Object) Implements System.Windows.Markup.IComponentConnector.Connect
+        If (connectionId = 1) Then
+            Me.logo = CType(target,System.Windows.Controls.Image)
+            Return
+        End If
+        If (connectionId = 2) Then
+            Me.UserId = CType(target,System.Windows.Controls.TextBox)
+            Return
+        End If
+        If (connectionId = 3) Then
+            Me.Password = CType(target,System.Windows.Controls.PasswordBox)
+            Return
+        End If
+        If (connectionId = 4) Then
+            Me.login = CType(target,System.Windows.Controls.Button)
+            Return
+        End If
+        Me._contentLoaded = true
+    End Sub
+End Class
