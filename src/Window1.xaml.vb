@@ -8,9 +8,12 @@ Public Class Window1
         Marshal.ZeroFreeGlobalAllocUnicode(pwdptr)
 
         If Trim(UserId.Text) = "" Then
+            MessageBox.Show("ユーザーIDを入力してください。", "ログイン", MessageBoxButton.OK)
+            Exit Sub
         Else
             If Trim(pwdstr) = "" Then
-
+                MessageBox.Show("パスワードを入力してください。", "ログイン", MessageBoxButton.OK)
+                Exit Sub
             End If
         End If
 

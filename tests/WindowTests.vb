@@ -16,6 +16,7 @@ Public Class WindowTests
     <Theory>
     <InlineData("login.baml", "Window1")>
     <InlineData("mainwindow.baml", "MainWindow")>
+    <InlineData("menu.baml", "Menu")>
     Public Sub WindowXamlMatchesItsConnect(baml As String, window As String)
         Dim connect = Regex.Matches(File.ReadAllText(Path.Combine(Src, window & ".xaml.designer.vb")),
             "connectionId = (\d+)\) Then\s+Me\.(\w+) = CType\(target,System\.Windows\.Controls\.(\w+)\)")
