@@ -10,13 +10,14 @@ Public Class WindowTests
 
     ' The BAML type ids that WPF gives the controls these windows name.
     Private Shared ReadOnly KnownTypes As New Dictionary(Of Short, String) From {
-        {-55, "Button"}, {-281, "Image"}, {-441, "PasswordBox"}, {-639, "TextBox"}}
+        {-55, "Button"}, {-92, "ComboBox"}, {-281, "Image"}, {-441, "PasswordBox"}, {-639, "TextBox"}}
 
     ' Each window's BAML is in the exe, and its named elements carry the ids and types that its checked-in Connect expects.
     <Theory>
     <InlineData("login.baml", "Window1")>
     <InlineData("mainwindow.baml", "MainWindow")>
     <InlineData("menu.baml", "Menu")>
+    <InlineData("buyinpunt.baml", "BuyInpunt")>
     Public Sub WindowXamlMatchesItsConnect(baml As String, window As String)
         Dim connect = Regex.Matches(File.ReadAllText(Path.Combine(Src, window & ".xaml.designer.vb")),
             "connectionId = (\d+)\) Then\s+Me\.(\w+) = CType\(target,System\.Windows\.Controls\.(\w+)\)")
