@@ -9,7 +9,7 @@ Public Class BuyInpunt
         Dim result = MessageBox.Show("登録しますか？", "更新確認", MessageBoxButton.OKCancel)
 
         If result = MessageBoxResult.OK Then
-            IO.File.AppendAllLines("BuyInpunt.csv", {String.Join(",", Sinseibi.Text, KaishaCD.Text, Kaishamei.Text, Shohinmei.Text, Kakaku.Text, Tani.Text, Enkakau.Text)})
+            IO.File.AppendAllLines("BuyInpunt.csv", {String.Join(",", {Sinseibi.Text, KaishaCD.Text, Kaishamei.Text, Shohinmei.Text, Kakaku.Text, Tani.Text, Enkakau.Text}.Select(Function(v) """" & v.Replace("""", """""") & """"))})
             result = MessageBox.Show("登録しました！", "更新確認", MessageBoxButton.OK)
         End If
     End Sub
