@@ -10,7 +10,7 @@ Public Class BuyInpunt
 
         If result = MessageBoxResult.OK Then
             IO.File.AppendAllLines("BuyInpunt.csv", {String.Join(",", {Sinseibi.Text, KaishaCD.Text, Kaishamei.Text, Shohinmei.Text, Kakaku.Text, Tani.Text, Enkakau.Text}.Select(Function(v) """" & v.Replace("""", """""") & """"))})
-            result = MessageBox.Show("登録しました！", "更新確認", MessageBoxButton.OK)
+            MessageBox.Show("登録しました！", "更新確認", MessageBoxButton.OK)
         End If
     End Sub
 End Class
