@@ -6,7 +6,7 @@ Imports System
 Namespace My.Resources
     
     '''<summary>
-    '''  厳密に型指定されたリソース クラスなどです。ローカライズされた文字列などを検索するために使用します。
+    '''  ローカライズされた文字列などを検索するための、厳密に型指定されたリソース クラスです。
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "4.0.0.0"),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -33,7 +33,7 @@ Namespace My.Resources
         End Property
         
         '''<summary>
-        '''  すべてについて、現在のスレッドの CurrentUICulture プロパティをオーバーライドします
+        '''  厳密に型指定されたこのリソース クラスを使用して、すべての検索リソースに対し、
         '''  現在のスレッドの CurrentUICulture プロパティをオーバーライドします。
         '''</summary>
         <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
