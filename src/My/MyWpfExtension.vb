@@ -79,7 +79,7 @@ Namespace My
         '''     "New MyWindows.[WindowName]" and, for each, keeps track of one "DefaultInstance".
         '''     You can use this class
         '''     to access the default instance of any window without having to reference it by name,
-        '''     e.g. "MyWindows.Window1.Show()"
+        '''     e.g. "My.Windows.Window1.Show()"
         ''' </summary>
         <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never),
          Global.Microsoft.VisualBasic.MyGroupCollection("System.Windows.Window", "Create__Instance__", "Dispose__Instance__", "My.MyWpfExtenstionModule.Windows")>
